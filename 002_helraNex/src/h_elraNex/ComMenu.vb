@@ -1,0 +1,7 @@
+Namespace h_elraNex
+''' <summary>
+''' All set-up of this menu strip, which is its font, is in the designer half of this partial class.
+''' </summary>
+Public Class ComMenu
+End Class
+End Namespace

@@ -40,33 +40,33 @@ Public Class BaseRootForm
         ' start position.
         Dim rcScreen As Rectangle = System.Windows.Forms.Screen.PrimaryScreen.Bounds
         Select Case M_locLocationType
-            Case solleNo.Location.LT
+            Case solleNo.Location.LeftUp
                 Me.Top = 0
                 Me.Left = 0
-            Case solleNo.Location.LC
+            Case solleNo.Location.LeftCenter
                 ' CInt rounds halves to even: a 1080-high screen and 691-high form give 540 -
                 ' 345.5 = 194.5, stored as 194.
                 Me.Top = CInt(rcScreen.Height / 2 - Me.Height / 2)
                 Me.Left = 0
-            Case solleNo.Location.LB
+            Case solleNo.Location.LeftDown
                 Me.Top = rcScreen.Height - Me.Height
                 Me.Left = 0
-            Case solleNo.Location.CT
+            Case solleNo.Location.CenterUp
                 Me.Top = 0
                 Me.Left = CInt(rcScreen.Width / 2 - Me.Width / 2)
-            Case solleNo.Location.CC
+            Case solleNo.Location.CenterCenter
                 Me.Top = CInt(rcScreen.Height / 2 - Me.Height / 2)
                 Me.Left = CInt(rcScreen.Width / 2 - Me.Width / 2)
-            Case solleNo.Location.CB
+            Case solleNo.Location.CenterDown
                 Me.Top = rcScreen.Height - Me.Height
                 Me.Left = CInt(rcScreen.Width / 2 - Me.Width / 2)
-            Case solleNo.Location.RT
+            Case solleNo.Location.RightUp
                 Me.Top = 0
                 Me.Left = rcScreen.Width - Me.Width
-            Case solleNo.Location.RC
+            Case solleNo.Location.RightCenter
                 Me.Top = CInt(rcScreen.Height / 2 - Me.Height / 2)
                 Me.Left = rcScreen.Width - Me.Width
-            Case solleNo.Location.RB
+            Case solleNo.Location.RightDown
                 Me.Top = rcScreen.Height - Me.Height
                 Me.Left = rcScreen.Width - Me.Width
         End Select

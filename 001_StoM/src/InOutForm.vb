@@ -254,7 +254,7 @@ Public Class InOutForm
         filePath = solleNo.ComAppFunction.FileSaveDialog("入出庫表エクセルの保存位置の選択", _
                                              AppLibrary.Mdl_xmlClass.SaveFilePath, _
                                              AppLibrary.Mdl_xmlClass.InOutFileName, _
-                                             solleNo.OpenDialogMode.Excel, False, False)
+                                             solleNo.OpenDialogMode.xls, False, False)
 
         ' An empty path skips the export.
         If filePath <> String.Empty Then

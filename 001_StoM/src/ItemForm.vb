@@ -503,7 +503,7 @@ Public Class ItemForm
 
         'Excel出力ファイル選択
         strFileName = solleNo.ComAppFunction.FileSaveDialog("商品表エクセルの保存位置の選択", Mdl_xmlClass.SaveFilePath, _
-           Mdl_xmlClass.ItemFileName, solleNo.OpenDialogMode.Excel, False, False)
+           Mdl_xmlClass.ItemFileName, solleNo.OpenDialogMode.xls, False, False)
         '出力
         If strFileName <> Nothing Then
             Call AppLibrary.GridExcelOut(dgvItem, strFileName, "商品表")

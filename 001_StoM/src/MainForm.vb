@@ -527,7 +527,7 @@ Public Class MainForm
                              "在庫ファイルの保存位置の選択", _
                              AppLibrary.Mdl_xmlClass.SaveFilePath, _
                              AppLibrary.Mdl_xmlClass.StockFileName, _
-                             OpenDialogMode.Excel, _
+                             OpenDialogMode.xls, _
                              False, _
                              False)
 

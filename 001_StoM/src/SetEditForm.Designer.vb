@@ -23,42 +23,42 @@ Partial Class SetEditForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
-        Me.mnuComMenu = New solleNo.AppMenu(Me.components)
-        Me.mnuMenu = New solleNo.AppMenuItem(Me.components)
-        Me.mnuUpdate = New solleNo.AppMenuItem(Me.components)
-        Me.mnuInOutDelete = New solleNo.AppMenuItem(Me.components)
-        Me.mnuAllDelete = New solleNo.AppMenuItem(Me.components)
-        Me.AppMenuLine3 = New solleNo.AppMenuLine(Me.components)
-        Me.mnuMainMenu = New solleNo.AppMenuItem(Me.components)
-        Me.AppMenuLine1 = New solleNo.AppMenuLine(Me.components)
-        Me.mnuReadme = New solleNo.AppMenuItem(Me.components)
-        Me.mnuVersion = New solleNo.AppMenuItem(Me.components)
-        Me.AppMenuLine2 = New solleNo.AppMenuLine(Me.components)
-        Me.mnuEnd = New solleNo.AppMenuItem(Me.components)
-        Me.lblTitle = New solleNo.AppLabel(Me.components)
-        Me.pnlEdit = New solleNo.AppPanel(Me.components)
-        Me.AppPanel2 = New solleNo.AppPanel(Me.components)
-        Me.AppLabel7 = New solleNo.AppLabel(Me.components)
-        Me.btnAllDelete = New solleNo.AppButton(Me.components)
-        Me.pnlInOutDelete = New solleNo.AppPanel(Me.components)
-        Me.AppLabel9 = New solleNo.AppLabel(Me.components)
-        Me.AppLabel8 = New solleNo.AppLabel(Me.components)
-        Me.dtbDeleteDate = New solleNo.AppDateBox(Me.components)
-        Me.AppLabel6 = New solleNo.AppLabel(Me.components)
-        Me.btnDelete = New solleNo.AppButton(Me.components)
-        Me.pnlDefault = New solleNo.AppPanel(Me.components)
-        Me.AppLabel3 = New solleNo.AppLabel(Me.components)
-        Me.btnUpdate = New solleNo.AppButton(Me.components)
-        Me.AppLabel2 = New solleNo.AppLabel(Me.components)
-        Me.txtInOutFileName = New solleNo.AppTextBox(Me.components)
-        Me.AppLabel1 = New solleNo.AppLabel(Me.components)
-        Me.txtItemFileName = New solleNo.AppTextBox(Me.components)
-        Me.btnSaveFilePathRefer = New solleNo.AppButton(Me.components)
-        Me.AppLabel5 = New solleNo.AppLabel(Me.components)
-        Me.AppLabel4 = New solleNo.AppLabel(Me.components)
-        Me.txtStockFileName = New solleNo.AppTextBox(Me.components)
-        Me.txtSaveFilePath = New solleNo.AppTextBox(Me.components)
-        Me.btnBack = New solleNo.AppButton(Me.components)
+        Me.mnuComMenu = New StoM.AppMenu(Me.components)
+        Me.mnuMenu = New StoM.AppMenuItem(Me.components)
+        Me.mnuUpdate = New StoM.AppMenuItem(Me.components)
+        Me.mnuInOutDelete = New StoM.AppMenuItem(Me.components)
+        Me.mnuAllDelete = New StoM.AppMenuItem(Me.components)
+        Me.AppMenuLine3 = New StoM.AppMenuLine(Me.components)
+        Me.mnuMainMenu = New StoM.AppMenuItem(Me.components)
+        Me.AppMenuLine1 = New StoM.AppMenuLine(Me.components)
+        Me.mnuReadme = New StoM.AppMenuItem(Me.components)
+        Me.mnuVersion = New StoM.AppMenuItem(Me.components)
+        Me.AppMenuLine2 = New StoM.AppMenuLine(Me.components)
+        Me.mnuEnd = New StoM.AppMenuItem(Me.components)
+        Me.lblTitle = New StoM.AppLabel(Me.components)
+        Me.pnlEdit = New StoM.AppPanel(Me.components)
+        Me.AppPanel2 = New StoM.AppPanel(Me.components)
+        Me.AppLabel7 = New StoM.AppLabel(Me.components)
+        Me.btnAllDelete = New StoM.AppButton(Me.components)
+        Me.pnlInOutDelete = New StoM.AppPanel(Me.components)
+        Me.AppLabel9 = New StoM.AppLabel(Me.components)
+        Me.AppLabel8 = New StoM.AppLabel(Me.components)
+        Me.dtbDeleteDate = New StoM.AppDateBox(Me.components)
+        Me.AppLabel6 = New StoM.AppLabel(Me.components)
+        Me.btnDelete = New StoM.AppButton(Me.components)
+        Me.pnlDefault = New StoM.AppPanel(Me.components)
+        Me.AppLabel3 = New StoM.AppLabel(Me.components)
+        Me.btnUpdate = New StoM.AppButton(Me.components)
+        Me.AppLabel2 = New StoM.AppLabel(Me.components)
+        Me.txtInOutFileName = New StoM.AppTextBox(Me.components)
+        Me.AppLabel1 = New StoM.AppLabel(Me.components)
+        Me.txtItemFileName = New StoM.AppTextBox(Me.components)
+        Me.btnSaveFilePathRefer = New StoM.AppButton(Me.components)
+        Me.AppLabel5 = New StoM.AppLabel(Me.components)
+        Me.AppLabel4 = New StoM.AppLabel(Me.components)
+        Me.txtStockFileName = New StoM.AppTextBox(Me.components)
+        Me.txtSaveFilePath = New StoM.AppTextBox(Me.components)
+        Me.btnBack = New StoM.AppButton(Me.components)
         Me.mnuComMenu.SuspendLayout()
         Me.pnlEdit.SuspendLayout()
         Me.AppPanel2.SuspendLayout()
@@ -634,41 +634,41 @@ Partial Class SetEditForm
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents mnuComMenu As solleNo.AppMenu
+    Friend WithEvents mnuComMenu As StoM.AppMenu
     Friend WithEvents メニューToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuUpdate As solleNo.AppMenuItem
-    Friend WithEvents AppMenuLine1 As solleNo.AppMenuLine
-    Friend WithEvents mnuVersion As solleNo.AppMenuItem
-    Friend WithEvents AppMenuLine2 As solleNo.AppMenuLine
-    Friend WithEvents mnuEnd As solleNo.AppMenuItem
-    Friend WithEvents mnuMainMenu As solleNo.AppMenuItem
-    Friend WithEvents lblTitle As solleNo.AppLabel
-    Friend WithEvents pnlEdit As solleNo.AppPanel
-    Friend WithEvents btnBack As solleNo.AppButton
-    Friend WithEvents mnuMenu As solleNo.AppMenuItem
-    Friend WithEvents AppMenuLine3 As solleNo.AppMenuLine
-    Friend WithEvents pnlDefault As solleNo.AppPanel
-    Friend WithEvents mnuReadme As solleNo.AppMenuItem
-    Friend WithEvents btnSaveFilePathRefer As solleNo.AppButton
-    Friend WithEvents AppLabel5 As solleNo.AppLabel
-    Friend WithEvents AppLabel4 As solleNo.AppLabel
-    Friend WithEvents txtStockFileName As solleNo.AppTextBox
-    Friend WithEvents txtSaveFilePath As solleNo.AppTextBox
-    Friend WithEvents AppLabel2 As solleNo.AppLabel
-    Friend WithEvents txtInOutFileName As solleNo.AppTextBox
-    Friend WithEvents AppLabel1 As solleNo.AppLabel
-    Friend WithEvents txtItemFileName As solleNo.AppTextBox
-    Friend WithEvents btnUpdate As solleNo.AppButton
-    Friend WithEvents pnlInOutDelete As solleNo.AppPanel
-    Friend WithEvents AppLabel6 As solleNo.AppLabel
-    Friend WithEvents btnDelete As solleNo.AppButton
-    Friend WithEvents AppLabel3 As solleNo.AppLabel
-    Friend WithEvents AppPanel2 As solleNo.AppPanel
-    Friend WithEvents AppLabel7 As solleNo.AppLabel
-    Friend WithEvents btnAllDelete As solleNo.AppButton
-    Friend WithEvents mnuInOutDelete As solleNo.AppMenuItem
-    Friend WithEvents mnuAllDelete As solleNo.AppMenuItem
-    Friend WithEvents AppLabel8 As solleNo.AppLabel
-    Friend WithEvents dtbDeleteDate As solleNo.AppDateBox
-    Friend WithEvents AppLabel9 As solleNo.AppLabel
+    Friend WithEvents mnuUpdate As StoM.AppMenuItem
+    Friend WithEvents AppMenuLine1 As StoM.AppMenuLine
+    Friend WithEvents mnuVersion As StoM.AppMenuItem
+    Friend WithEvents AppMenuLine2 As StoM.AppMenuLine
+    Friend WithEvents mnuEnd As StoM.AppMenuItem
+    Friend WithEvents mnuMainMenu As StoM.AppMenuItem
+    Friend WithEvents lblTitle As StoM.AppLabel
+    Friend WithEvents pnlEdit As StoM.AppPanel
+    Friend WithEvents btnBack As StoM.AppButton
+    Friend WithEvents mnuMenu As StoM.AppMenuItem
+    Friend WithEvents AppMenuLine3 As StoM.AppMenuLine
+    Friend WithEvents pnlDefault As StoM.AppPanel
+    Friend WithEvents mnuReadme As StoM.AppMenuItem
+    Friend WithEvents btnSaveFilePathRefer As StoM.AppButton
+    Friend WithEvents AppLabel5 As StoM.AppLabel
+    Friend WithEvents AppLabel4 As StoM.AppLabel
+    Friend WithEvents txtStockFileName As StoM.AppTextBox
+    Friend WithEvents txtSaveFilePath As StoM.AppTextBox
+    Friend WithEvents AppLabel2 As StoM.AppLabel
+    Friend WithEvents txtInOutFileName As StoM.AppTextBox
+    Friend WithEvents AppLabel1 As StoM.AppLabel
+    Friend WithEvents txtItemFileName As StoM.AppTextBox
+    Friend WithEvents btnUpdate As StoM.AppButton
+    Friend WithEvents pnlInOutDelete As StoM.AppPanel
+    Friend WithEvents AppLabel6 As StoM.AppLabel
+    Friend WithEvents btnDelete As StoM.AppButton
+    Friend WithEvents AppLabel3 As StoM.AppLabel
+    Friend WithEvents AppPanel2 As StoM.AppPanel
+    Friend WithEvents AppLabel7 As StoM.AppLabel
+    Friend WithEvents btnAllDelete As StoM.AppButton
+    Friend WithEvents mnuInOutDelete As StoM.AppMenuItem
+    Friend WithEvents mnuAllDelete As StoM.AppMenuItem
+    Friend WithEvents AppLabel8 As StoM.AppLabel
+    Friend WithEvents dtbDeleteDate As StoM.AppDateBox
+    Friend WithEvents AppLabel9 As StoM.AppLabel
 End Class

@@ -9,7 +9,7 @@ Imports System.Security.Cryptography
 Imports System.Data
 Imports Microsoft.VisualBasic.FileIO
 
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' 拡張関数
 ''' </summary>

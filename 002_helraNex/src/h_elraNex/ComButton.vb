@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Recolours on focus Enter and Leave, and can swap text, font and fore colour while the mouse is
 ''' over it, restoring them on mouse leave.

@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Check box that recolours on GotFocus and LostFocus rather than on Enter and Leave.
 ''' </summary>

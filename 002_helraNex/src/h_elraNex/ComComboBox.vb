@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Multi-column owner-drawn combo: M_Items holds every cell of each row, and the base Items list
 ''' holds only the bound column's value, both at the same index.

@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Adds no behaviour of its own; the preset font comes from InitializeComponent.
 ''' </summary>

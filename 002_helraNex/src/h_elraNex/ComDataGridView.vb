@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Grid that binds a DataTable and hides its columns until each is set up. It numbers rows in the
 ''' row header and moves between editable cells by keyboard.

@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ComDateBox
     Inherits System.Windows.Forms.TextBox

@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Text box for dates. It shows ActiveBackColor while focused and BaseBackColor otherwise, and
 ''' reformats its text on validation.

@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ComImageBox
     Inherits System.Windows.Forms.UserControl

@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 Public Class ComImageBox
 
     ''' <summary>

@@ -1,7 +1,7 @@
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text
 
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Label that can paint a gradient background with a border. It can also swap its text, font and
 ''' colour while the mouse is over it.

@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Menu item whose only set-up is the font applied in InitializeComponent.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace h_elraNex
+Namespace solleNo
 ''' <summary>
 ''' Menu separator set up like ComMenuItem, except that no font is set.
 ''' </summary>

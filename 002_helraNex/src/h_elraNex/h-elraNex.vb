@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.Windows.Forms
 
-Namespace h_elraNex
+Namespace solleNo
     ''' <summary>
     ''' MS-Access を接続する場合の接続処理用クラス
     ''' </summary>

@@ -180,7 +180,7 @@ Public Class ComNumericUpDown
     ''' <param name="sender">イベント中のオブジェクト名</param>
     ''' <param name="e">CancelEventArgs</param>
     ''' <remarks></remarks>
-    Private Sub SocNumericUpDown_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SocNumericUpDown_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
 
         If TextActiveSelect = True Then
             'コントロールの文字選択

@@ -1,0 +1,11 @@
+#!/bin/bash
+# Builds everything and runs all tests under Mono on a virtual display. The tests run in xunit's
+# console runner beside 在子's tests: 在子 reads its files from Application.StartupPath, which Mono
+# takes from the running .exe, so `dotnet test`'s own test host (in the SDK's folder) can't serve.
+set -e
+cd "$(dirname "$0")/.."
+dotnet build StoM.sln -nologo -v q
+export MONO_IOMAP=all
+out=001_StoM/tests/bin/Debug/net48
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" \
+    "$out/StoM.Tests.dll" 002_helraNex/tests/bin/Debug/net48/App.Tests.dll -parallel none -noshadow "$@"

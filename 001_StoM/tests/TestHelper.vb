@@ -5,6 +5,8 @@
 Friend Module TestHelper
 
     Friend ReadOnly SaveFolder As String = Path.Combine(Path.GetTempPath(), "StoM.Tests")
+    Friend ReadOnly Items() As String = {"A01,りんご,5,個", "A02,みかん,2,箱", "A03,ぶどう,1,個"}
+    Friend ReadOnly Stock() As String = {"A01,りんご,3,個,5", "A03,ぶどう,9,個,1"}
 
     ''' <summary>
     ''' 在子's default form instances (MainForm.Show() and the like).
@@ -45,6 +47,13 @@ Friend Module TestHelper
     Function ReadCsv(ByVal name As String) As String()
         Dim table As DataTable = solleNo.ComAppFunction.CsvInTable(DataPath(name))
         Return table.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The values of one column of a grid, row by row.
+    ''' </summary>
+    Function Column(ByVal grid As DataGridView, ByVal name As String) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)).ToArray()
     End Function
 
     Function DataPath(ByVal name As String) As String

@@ -31,7 +31,7 @@ Friend Module UiTest
     ''' <summary>
     ''' Runs action while a timer answers each modal box or dialog it opens with the next of answers
     ''' (OK once none is left), and returns their texts: a message box's message, a dialog's title.
-    ''' A dialog is answered with its accept or cancel button; inspect, if given, sees it first.
+    ''' A dialog is answered with its accept or cancel button, or its OK or Cancel one; inspect, if given, sees it first.
     ''' </summary>
     Function Answering(ByVal action As Action, ByVal ParamArray answers() As DialogResult) As List(Of String)
         Return Answering(action, Nothing, answers)
@@ -53,7 +53,9 @@ Friend Module UiTest
                     Else
                         texts.Add(frm.Text)
                         If inspect IsNot Nothing Then inspect(frm)
-                        CType(If(answer = DialogResult.OK, frm.AcceptButton, frm.CancelButton), IButtonControl).PerformClick()
+                        Dim button As IButtonControl = If(answer = DialogResult.OK, frm.AcceptButton, frm.CancelButton)
+                        If button Is Nothing Then button = Buttons(frm).First(Function(b) b.Text = answer.ToString())
+                        button.PerformClick()
                     End If
                 Next
             End Sub
@@ -64,6 +66,10 @@ Friend Module UiTest
             timer.Dispose()
         End Try
         Return texts
+    End Function
+
+    Private Function Buttons(ByVal parent As Control) As IEnumerable(Of Button)
+        Return parent.Controls.OfType(Of Button).Concat(parent.Controls.Cast(Of Control).SelectMany(Function(c) Buttons(c)))
     End Function
 
 End Module

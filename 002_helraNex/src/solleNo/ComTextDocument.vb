@@ -85,7 +85,7 @@ Public Class ComTextDocument
 
         '外枠の領域の大きさを求める
         Dim intClipRight As Integer = e.PageBounds.Width + intRight
-        Dim intClipBottom As Integer = e.PageBounds.Height + intBottom
+        Dim intClipBottom As Integer = intBottom
 
         'ラインの縦の大きさを求める
         Dim intLineHeight As Integer = M_fotValueFont.Height

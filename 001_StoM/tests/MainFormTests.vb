@@ -89,7 +89,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub Register_WarnsOnABlankTypeOrCode_AndOnAnUnknownCode_AndClearEmptiesTheInputs()
+    Public Sub Register_WarnsOnABlankTypeOrCode_AnUnknownCode_OrAMissingFile_AndClearEmptiesTheInputs()
         OnScreens(
             Sub()
                 WriteData(Items, Stock)
@@ -103,6 +103,11 @@ Public Class MainFormTests
                     .cboItemCode.Text = "Z99"
                     Assert.Equal({"商品CDが存在しません。"}, Answering(Sub() .btnUpdate.PerformClick()))
                     Assert.Equal("入庫", .cboInOutType.Text)
+                    File.Delete(DataPath(SystemInfo.InOutFilePath))
+                    .cboItemCode.Text = "A01"
+                    Assert.Equal({"在子_InOutが存在しません。"}, Answering(Sub() .btnUpdate.PerformClick()))
+                    Assert.Equal("A01", .cboItemCode.Text)
+                    WriteCsv(SystemInfo.InOutFilePath, "ExeDate,InOutFlag,ItemCode,ItemName,Count,Unit", Nothing)
                     .nudCount.Value = 9
                     .btnUpdateClear.PerformClick()
                     Assert.Equal(("", "", 1D), (.cboInOutType.Text, .cboItemCode.Text, .nudCount.Value))

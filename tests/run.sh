@@ -6,6 +6,8 @@ set -e
 cd "$(dirname "$0")/.."
 dotnet build StoM.sln -nologo -v q
 export MONO_IOMAP=all
+# The Japanese culture and font of 在子's users, as the README starts it.
+export LANG=ja_JP.UTF-8
 out=001_StoM/tests/bin/Debug/net48
 log=$(mktemp)
 set +e

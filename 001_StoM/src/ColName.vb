@@ -61,10 +61,10 @@ Module XmlClass
     '=====================================================================
     Public Function WriteXml(ByVal xmlClass As ValueXml, _
                              ByVal strFileName As String) As Boolean
-        ' Any exception is shown and turned into False.
+        ' Any exception is shown and turned into False; the file is closed either way.
+        ' FileMode.Create overwrites an existing file of the same name.
+        Dim FileStream As System.IO.FileStream = Nothing
         Try
-            ' FileMode.Create overwrites an existing file of the same name.
-            Dim FileStream As System.IO.FileStream
 
             'xmlシリアライザの作成
             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(ValueXml))
@@ -82,6 +82,8 @@ Module XmlClass
         Catch ex As Exception
             MessageBox.Show(ex.Message, "システムエラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
+        Finally
+            If IsNothing(FileStream) = False Then FileStream.Close()
         End Try
     End Function
 
@@ -94,9 +96,10 @@ Module XmlClass
     '返り値：ValueXml
     '=====================================================================
     Public Function ReadXml(ByVal strFileName As String) As ValueXml
-        ' A missing file makes FileMode.Open throw, which ends here in Nothing.
+        ' A missing file makes FileMode.Open throw, which ends here in Nothing. The file is closed
+        ' either way.
+        Dim FileStream As System.IO.FileStream = Nothing
         Try
-            Dim FileStream As System.IO.FileStream
 
             'xmlシリアライザの作成
             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(ValueXml))
@@ -117,6 +120,8 @@ Module XmlClass
             ' The caller receives Nothing only after this message has been shown.
             MessageBox.Show(ex.Message, "警告", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return Nothing
+        Finally
+            If IsNothing(FileStream) = False Then FileStream.Close()
         End Try
     End Function
 End Module

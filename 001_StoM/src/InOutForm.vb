@@ -189,8 +189,9 @@ Public Class InOutForm
             If strFIND <> String.Empty Then
                 strFIND = strFIND & " AND "
             End If
-            ' Item name matches anywhere in the name.
-            strFIND = strFIND & "ItemName Like '*" & Me.txtItemName_Sch.Text.Replace("'", "''") & "*'"
+            ' Item name matches anywhere in the name; wildcards and brackets typed in it are
+            ' bracketed, so they match as themselves.
+            strFIND = strFIND & "ItemName Like '*" & System.Text.RegularExpressions.Regex.Replace(Me.txtItemName_Sch.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "*'"
         End If
 
         If Me.cboInOutType_Sch.Text <> String.Empty Then

@@ -64,7 +64,7 @@ Public Class ItemForm
 
         ' This runs on every keystroke and whenever a grid row fills the box. The label shows 更新
         ' for an existing code and 新規 for a new one.
-        adrResults = Mdl_dblItem.Select("ItemCode='" & txtItemCode.Text & "'")
+        adrResults = Mdl_dblItem.Select("ItemCode='" & txtItemCode.Text.Trim.Replace("'", "''") & "'")
         If adrResults.Length > 0 Then
             lblmode.Text = "更新"
             lblmode.BackColor = Color.LightCyan
@@ -197,12 +197,13 @@ Public Class ItemForm
             ' stays empty.
             If Not strFilter = String.Empty Then strFilter &= " AND "
             ' Item code is an exact match, while the name matches anywhere in the text through the
-            ' Like wildcards.
-            strFilter &= "ItemCode = '" & txtItemCode_Sch.Text & "'"
+            ' Like wildcards. Quotes are doubled, and wildcards and brackets typed in the name are
+            ' bracketed, so the typed text is matched as it is.
+            strFilter &= "ItemCode = '" & txtItemCode_Sch.Text.Replace("'", "''") & "'"
         End If
         If txtItemName_Sch.Text <> String.Empty Then
             If Not strFilter = String.Empty Then strFilter &= " AND "
-            strFilter &= "ItemName Like '*" & txtItemName_Sch.Text & "*'"
+            strFilter &= "ItemName Like '*" & System.Text.RegularExpressions.Regex.Replace(txtItemName_Sch.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "*'"
         End If
 
         '検索処理
@@ -244,7 +245,7 @@ Public Class ItemForm
         If UpdateCheak() = False Then Return
 
         '対処CDがマスタにあるか調べる
-        adrResults = Mdl_dblItem.Select("ItemCode='" & txtItemCode.Text & "'")
+        adrResults = Mdl_dblItem.Select("ItemCode='" & txtItemCode.Text.Trim.Replace("'", "''") & "'")
         ' The confirmation is asked only when the code already exists. A new code is saved without
         ' a prompt.
         If adrResults.Length > 0 Then
@@ -257,7 +258,12 @@ Public Class ItemForm
         End If
 
         '更新
-        If Not UpdateCsv() Then Return
+        If Not UpdateCsv() Then
+            Mdl_dblItem.RejectChanges()
+            Mdl_dblStock.RejectChanges()
+            Mdl_dblInOut.RejectChanges()
+            Return
+        End If
         '商品マスタのGridを表示
         Call Me.GridItem()
 
@@ -298,7 +304,7 @@ Public Class ItemForm
 
         '商品マスタの更新処理
         Dim adrResults() As DataRow
-        adrResults = Mdl_dblItem.Select("ItemCode='" & txtItemCode.Text & "'")
+        adrResults = Mdl_dblItem.Select("ItemCode='" & txtItemCode.Text.Trim.Replace("'", "''") & "'")
         If adrResults.Length > 0 Then
             adrResults(0).Item("ItemName") = txtItemName.Text.Trim
             adrResults(0).Item("Unit") = cboUnit.Text.Trim
@@ -307,7 +313,7 @@ Public Class ItemForm
             '商品ｺｰﾄﾞ順に並べ、配列に追加
             Dim adrNewRow As DataRow = Mdl_dblItem.NewRow
 
-            adrNewRow.Item("ItemCode") = txtItemCode.Text               '商品CD
+            adrNewRow.Item("ItemCode") = txtItemCode.Text.Trim          '商品CD
             adrNewRow.Item("ItemName") = txtItemName.Text.Trim          '商品名
             adrNewRow.Item("OrderLine") = nudOrderline.Value            '注意位置
             adrNewRow.Item("Unit") = cboUnit.Text.Trim                  '単位
@@ -316,18 +322,15 @@ Public Class ItemForm
             ' ItemCode order. Codes are compared as text, so "10" sorts before "9". Example: with
             ' codes A01 and A03, the new code A02 stops the loop at i = 1.
             For i = 0 To Mdl_dblItem.Rows.Count - 1
-                If Mdl_dblItem.Rows(i).Item("ItemCode").ToString > txtItemCode.Text Then Exit For
+                If Mdl_dblItem.Rows(i).Item("ItemCode").ToString > txtItemCode.Text.Trim Then Exit For
             Next
             ' When no existing code is greater, the loop ends with i = Rows.Count, and InsertAt
             ' adds the row at the end.
             Mdl_dblItem.Rows.InsertAt(adrNewRow, i)
         End If
-        ' Commit the edits so the rows are no longer marked as changed before the table is written
-        ' out.
-        Mdl_dblItem.AcceptChanges()
 
         '在庫マスタの更新処理
-        adrResults = Mdl_dblStock.Select("ItemCode='" & txtItemCode.Text.Trim & "'")
+        adrResults = Mdl_dblStock.Select("ItemCode='" & txtItemCode.Text.Trim.Replace("'", "''") & "'")
         ' Only the first match is changed, so the stock table is expected to hold at most one row
         ' per item code.
         If adrResults.Length > 0 Then
@@ -335,19 +338,19 @@ Public Class ItemForm
             adrResults(0).Item("OrderLine") = nudOrderline.Value        '注意位置
             adrResults(0).Item("Unit") = cboUnit.Text.Trim              '単位
         End If
-        Mdl_dblStock.AcceptChanges()
 
         '入出庫マスタの更新処理
-        adrResults = Mdl_dblInOut.Select("ItemCode='" & txtItemCode.Text.Trim & "'")
+        adrResults = Mdl_dblInOut.Select("ItemCode='" & txtItemCode.Text.Trim.Replace("'", "''") & "'")
         ' Every movement row for the code gets the new name and unit. OrderLine is not kept on
         ' movement rows.
         For i = 0 To adrResults.Length - 1
             adrResults(i).Item("ItemName") = txtItemName.Text           '商品名
             adrResults(i).Item("Unit") = cboUnit.Text.Trim              '単位
         Next
-        Mdl_dblInOut.AcceptChanges()
 
         'Csv書込み
+        ' The edits stay pending until all three files are written; on False, DataUpdate rejects
+        ' them. A file written before the failure keeps them until the next save.
         If System.IO.File.Exists(Application.StartupPath & "\在子_Item") = False Then
             MessageBox.Show("在子_Itemが存在しません。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
@@ -372,6 +375,9 @@ Public Class ItemForm
             Return False
         End If
 
+        Mdl_dblItem.AcceptChanges()
+        Mdl_dblStock.AcceptChanges()
+        Mdl_dblInOut.AcceptChanges()
         Return True
 
     End Function
@@ -384,7 +390,7 @@ Public Class ItemForm
         Dim adrResults() As DataRow
 
         '対処CDがマスタにあるか調べる
-        adrResults = Mdl_dblItem.Select("ItemCode='" & txtItemCode.Text & "'")
+        adrResults = Mdl_dblItem.Select("ItemCode='" & txtItemCode.Text.Trim.Replace("'", "''") & "'")
         ' A delete needs an existing item code. Otherwise the user is warned and nothing changes.
         If adrResults.Length > 0 Then
             If MessageBox.Show("商品CD = " & txtItemCode.Text & " のデータを削除します。" & vbCrLf & _
@@ -400,7 +406,7 @@ Public Class ItemForm
         End If
 
         'このデータを入出庫データとして使用していないか調べる
-        adrResults = Mdl_dblInOut.Select("ItemCode='" & txtItemCode.Text & "'")
+        adrResults = Mdl_dblInOut.Select("ItemCode='" & txtItemCode.Text.Trim.Replace("'", "''") & "'")
         ' Each linked table asks its own question. Answering No at any step cancels the whole
         ' delete before anything is removed.
         If adrResults.Length > 0 Then
@@ -413,7 +419,7 @@ Public Class ItemForm
         End If
 
         'このデータを在庫データとして使用していないか調べる
-        adrResults = Mdl_dblStock.Select("ItemCode='" & txtItemCode.Text & "'")
+        adrResults = Mdl_dblStock.Select("ItemCode='" & txtItemCode.Text.Trim.Replace("'", "''") & "'")
         If adrResults.Length > 0 Then
             If MessageBox.Show("在庫データに商品CD = " & txtItemCode.Text & " のデータが存在します。" & vbCrLf & _
             "在庫データも削除してもよろしいですか？", "情報", MessageBoxButtons.YesNo, _
@@ -440,7 +446,7 @@ Public Class ItemForm
     Private Function DeleteCsv() As Boolean
 
         Dim adrResults() As DataRow
-        Dim strItemCode As String = txtItemCode.Text.Trim
+        Dim strItemCode As String = txtItemCode.Text.Trim.Replace("'", "''")
         Dim i As Integer
 
         '商品マスタの削除処理

@@ -243,8 +243,9 @@ Public Class MainForm
             If strWhere <> String.Empty Then
                 strWhere = strWhere & " AND "
             End If
-            ' The asterisks make this a contains match on the item name.
-            strWhere = strWhere & "ItemName Like '*" & txtItemName_Sch.Text.Replace("'", "''") & "*'"
+            ' The asterisks make this a contains match on the item name; wildcards and brackets
+            ' typed in it are bracketed, so they match as themselves.
+            strWhere = strWhere & "ItemName Like '*" & System.Text.RegularExpressions.Regex.Replace(txtItemName_Sch.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "*'"
         End If
 
         intWks = 0
@@ -326,7 +327,10 @@ Public Class MainForm
 
         '更新処理（CSVへ登録）
         If UpdateCsv() = False Then
-            ' The inputs are not cleared when saving fails.
+            ' The inputs are not cleared when saving fails, and the tables drop this entry, so
+            ' pressing 登録 again applies it once.
+            AppLibrary.Mdl_dblInOut.RejectChanges()
+            AppLibrary.Mdl_dblStock.RejectChanges()
             Exit Sub
         End If
 
@@ -341,6 +345,9 @@ Public Class MainForm
     Private Function UpdateCheak() As Boolean
 
         '入出庫チェック
+        ' As on leaving the box (LimitToList), a type not in the list is cleared first, so a
+        ' shortcut key that skips Validating cannot register it.
+        cboInOutType.FindItem(cboInOutType.BoundColumn - 1, cboInOutType.Text)
         If cboInOutType.Text.Trim = String.Empty Then
             MessageBox.Show("処理区分が空白です。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             cboInOutType.Focus()
@@ -408,8 +415,6 @@ Public Class MainForm
         Next
         AppLibrary.Mdl_dblInOut.Rows.InsertAt(dtrInOut, i)
 
-        ' The table is written to CSV as a whole below, so row states are not needed.
-        AppLibrary.Mdl_dblInOut.AcceptChanges()
         '-------------------------------------------
         '在庫テーブルに入力値を追加
         '-------------------------------------------
@@ -422,8 +427,7 @@ Public Class MainForm
 
             dtrSelect(0).Item("ItemName") = strItemName
             dtrSelect(0).Item("OrderLine") = strOrderLine
-            ' Only the exact texts 入庫 and 出庫 change Count. Any other non-blank text still writes a
-            ' history row but leaves the stock count as it was.
+            ' UpdateCheak lets only the listed types 入庫 and 出庫 through.
             Select Case cboInOutType.Text.Trim
                 Case "入庫"
                     dtrSelect(0).Item("Count") = CInt(dtrSelect(0).Item("Count")) + nudCount.Value
@@ -459,15 +463,13 @@ Public Class MainForm
             AppLibrary.Mdl_dblStock.Rows.InsertAt(dtrInOut, i)
         End If
 
-        AppLibrary.Mdl_dblStock.AcceptChanges()
-
 
         '入出庫データテーブル、在庫データテーブルをCSVに出力
         Dim strCsvFilePath As String = Application.StartupPath + "\在子_InOut"
 
-        ' Both tables already hold the new entry at this point, so returning False does not undo
-        ' it. The history file is written before the stock file, so a failure on the stock file
-        ' leaves only the history file updated.
+        ' Both tables hold the new entry as pending changes until both files are written; on
+        ' False, DataUpdate rejects them. The history file is written before the stock file, so a
+        ' failure on the stock file leaves the history file updated until the next save.
         If System.IO.File.Exists(strCsvFilePath) = False Then
             MessageBox.Show("在子_InOutが存在しません。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
@@ -488,6 +490,8 @@ Public Class MainForm
             End If
         End If
 
+        AppLibrary.Mdl_dblInOut.AcceptChanges()
+        AppLibrary.Mdl_dblStock.AcceptChanges()
         Return True
 
     End Function

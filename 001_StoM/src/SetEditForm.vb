@@ -175,6 +175,7 @@ Public Class SetEditForm
         If (Not Me.XmlUpdateCheak()) Then
             ' This returns before any value is copied, so a failed check leaves Mdl_xmlClass
             ' unchanged.
+            Me.ResumeLayout()
             Exit Sub
         End If
 

@@ -39,6 +39,9 @@ Public Class InOutFormTests
                     .txtItemName_Sch.Text = "it's"
                     .btnSearch.PerformClick()
                     Assert.Empty(Column(.dgvInOut, "Count"))
+                    .txtItemName_Sch.Text = "%"
+                    .btnSearch.PerformClick()
+                    Assert.Empty(Column(.dgvInOut, "Count"))
 
                     .btnReset.PerformClick()
                     Assert.Equal(("", "", thisMonth & "/01", lastDay), (.txtItemName_Sch.Text, .cboInOutType_Sch.Text, .dtbDateFrom_Sch.Text, .dtbDateTo_Sch.Text))

@@ -44,6 +44,9 @@ Public Class MainFormTests
                     .txtItemName_Sch.Text = "it's"
                     .btnSearch.PerformClick()
                     Assert.Equal({"it's"}, Column(.dgvStock, "ItemName"))
+                    .txtItemName_Sch.Text = "%"
+                    .btnSearch.PerformClick()
+                    Assert.Empty(Column(.dgvStock, "ItemName"))
                     .btnReset.PerformClick()
                     Assert.Equal("", .txtItemName_Sch.Text)
                     Assert.Equal(4, .dgvStock.RowCount)
@@ -103,6 +106,10 @@ Public Class MainFormTests
                     .cboItemCode.Text = "Z99"
                     Assert.Equal({"商品CDが存在しません。"}, Answering(Sub() .btnUpdate.PerformClick()))
                     Assert.Equal("入庫", .cboInOutType.Text)
+                    .cboInOutType.Text = "移動"
+                    .cboItemCode.Text = "A02"
+                    Assert.Equal({"処理区分が空白です。"}, Answering(Sub() .mnuUpdate.PerformClick()))
+                    .cboInOutType.Text = "入庫"
                     File.Delete(DataPath(SystemInfo.InOutFilePath))
                     .cboItemCode.Text = "A01"
                     Assert.Equal({"在子_InOutが存在しません。"}, Answering(Sub() .btnUpdate.PerformClick()))
@@ -114,6 +121,12 @@ Public Class MainFormTests
                 End With
                 Assert.Equal(Stock, ReadCsv(SystemInfo.StockFilePath))
                 Assert.Empty(ReadCsv(SystemInfo.InOutFilePath))
+                ' The failed entry is not left behind to be applied twice.
+                Screens.MainForm.cboInOutType.Text = "入庫"
+                Screens.MainForm.cboItemCode.Text = "A01"
+                Screens.MainForm.btnUpdate.PerformClick()
+                Assert.Equal({"A01,りんご,4,個,5", "A03,ぶどう,9,個,1"}, ReadCsv(SystemInfo.StockFilePath))
+                Assert.Single(ReadCsv(SystemInfo.InOutFilePath))
             End Sub)
     End Sub
 

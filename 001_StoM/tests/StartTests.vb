@@ -67,6 +67,9 @@ Public Class StartTests
                 Dim texts = Answering(Sub() AppLibrary.Main())
                 Assert.Equal(2, texts.Count)
                 Assert.Equal("設定ファイルの読込に失敗しました。", texts(1))
+                File.WriteAllText(DataPath(SystemInfo.XmlFilePath), "<ValueXml>")
+                Assert.Equal(2, Answering(Sub() AppLibrary.Main()).Count)
+                File.Open(DataPath(SystemInfo.XmlFilePath), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
             End Sub)
     End Sub
 

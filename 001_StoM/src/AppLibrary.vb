@@ -66,7 +66,7 @@ Sub Main()
 
         '処理系ファイル読込
         If GetStockItemInOutUnit() = False Then
-            ' GetStockItemInOutUnit has already reported which file is missing.
+            ' GetStockItemInOutUnit has already reported the missing or unreadable file.
             AppEnd()
             Exit Sub
         End If
@@ -88,8 +88,10 @@ Public Function GetStockItemInOutUnit() As Boolean
         MessageBox.Show(SystemInfo.StockFilePath & "が存在しません。")
         Return False
     End If
-    ' The path is the startup folder plus the bare constant name, with no extension added.
+    ' The path is the startup folder plus the bare constant name, with no extension added. A file
+    ' that CsvInTable cannot read (it shows why and gives Nothing) stops loading too.
     Mdl_dblStock = CsvInTable(Application.StartupPath & "\" & SystemInfo.StockFilePath)
+    If Mdl_dblStock Is Nothing Then Return False
 
     '商品ファイル読込
     If Not System.IO.File.Exists(Application.StartupPath & "\" & SystemInfo.ItemFilePath) Then
@@ -97,6 +99,7 @@ Public Function GetStockItemInOutUnit() As Boolean
         Return False
     End If
     Mdl_dblItem = CsvInTable(Application.StartupPath & "\" & SystemInfo.ItemFilePath)
+    If Mdl_dblItem Is Nothing Then Return False
 
     '入出庫ファイル読込
     If Not System.IO.File.Exists(Application.StartupPath & "\" & SystemInfo.InOutFilePath) Then
@@ -104,6 +107,7 @@ Public Function GetStockItemInOutUnit() As Boolean
         Return False
     End If
     Mdl_dblInOut = CsvInTable(Application.StartupPath & "\" & SystemInfo.InOutFilePath)
+    If Mdl_dblInOut Is Nothing Then Return False
 
     '単位ファイル読込
     If Not System.IO.File.Exists(Application.StartupPath & "\" & SystemInfo.UnitFilePath) Then
@@ -111,6 +115,7 @@ Public Function GetStockItemInOutUnit() As Boolean
         Return False
     End If
     Mdl_dblUnit = CsvInTable(Application.StartupPath & "\" & SystemInfo.UnitFilePath)
+    If Mdl_dblUnit Is Nothing Then Return False
 
     Return True
 

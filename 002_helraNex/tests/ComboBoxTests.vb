@@ -13,8 +13,9 @@ Public Class ComboBoxTests
             OnValidating(New ComponentModel.CancelEventArgs())
         End Sub
 
-        Public Sub Draw(ByVal g As Graphics, ByVal index As Integer, ByVal bounds As Rectangle)
-            OnDrawItem(New DrawItemEventArgs(g, Font, bounds, index, DrawItemState.None))
+        Public Sub Draw(ByVal g As Graphics, ByVal index As Integer, ByVal bounds As Rectangle,
+                        Optional ByVal state As DrawItemState = DrawItemState.None)
+            OnDrawItem(New DrawItemEventArgs(g, Font, bounds, index, state))
         End Sub
     End Class
 
@@ -78,6 +79,8 @@ Public Class ComboBoxTests
             Assert.Equal(Color.Gray.ToArgb(), picture.GetPixel(55, 19).ToArgb())
             Assert.Equal(Color.White.ToArgb(), picture.GetPixel(160, 10).ToArgb())
             Assert.Contains(Enumerable.Range(58, 40).Select(Function(x) picture.GetPixel(x, 8).GetBrightness()), Function(b) b < 0.3)
+            combo.Draw(g, 1, New Rectangle(0, 0, 200, 20), DrawItemState.Selected Or DrawItemState.Focus)
+            Assert.Equal(Color.DarkBlue.ToArgb(), picture.GetPixel(160, 10).ToArgb())
         End Using
     End Sub
 

@@ -24,6 +24,9 @@ Public Class FunctionTests
         Assert.Equal("あ", ComAppFunction.MidB("aあbい", 2, 2))
         Assert.Equal("あbい", ComAppFunction.MidB("aあbい", 2))
         Assert.Equal("bい", ComAppFunction.RightB("aあbい", 3))
+        Assert.Equal("aあ", ComAppFunction.LeftB("aあ", 10))
+        Assert.Equal("あbい", ComAppFunction.MidB("aあbい", 2, 10))
+        Assert.Equal("aあ", ComAppFunction.RightB("aあ", 10))
     End Sub
 
     <Fact>
@@ -119,6 +122,12 @@ Public Class FunctionTests
         ComAppFunction.DecryptFile(file & ".enc", "pass")
 
         Assert.Equal("在子" & vbCrLf & "stock", IO.File.ReadAllText(file, sjis))
+
+        Dim bytes() As Byte = Enumerable.Range(0, 256).Select(Function(b) CByte(b)).ToArray()
+        IO.File.WriteAllBytes(file, bytes)
+        ComAppFunction.EncryptFile(file, "pass")
+        ComAppFunction.DecryptFile(file & ".enc", "pass")
+        Assert.Equal(bytes, IO.File.ReadAllBytes(file))
     End Sub
 
 End Class

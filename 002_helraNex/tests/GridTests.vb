@@ -113,6 +113,10 @@ Public Class GridTests
                 grid.CurrentCell = grid.Rows(0).Cells("Name")
                 grid.Press(Keys.Delete)
                 Assert.Equal("りんご", grid.CurrentCell.Value)
+
+                grid.CurrentCell = Nothing
+                grid.Press(Keys.Tab)
+                grid.Press(Keys.Left)
             End Sub)
     End Sub
 

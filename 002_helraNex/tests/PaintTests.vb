@@ -51,6 +51,8 @@ Public Class PaintTests
                         Assert.Equal(Color.Black.ToArgb(), picture.GetPixel(0, 10).ToArgb())
                         Assert.True(picture.GetPixel(3, 10).R > 200 AndAlso picture.GetPixel(3, 10).B < 60)
                         Assert.True(picture.GetPixel(95, 10).B > 200 AndAlso picture.GetPixel(95, 10).R < 60)
+                        ctl.Width = 1
+                        Assert.Equal(Color.Black.ToArgb(), Drawn(ctl).GetPixel(0, 10).ToArgb())
                     Next
                 End Using
             End Sub)

@@ -122,7 +122,7 @@ Public Class ComAppFunction
             RtnDate = CDate(DateValue)
         Else
             '/を含んでいない時
-            If InStr("/", DateValue.ToString) = 0 Then
+            If InStr(DateValue.ToString, "/") = 0 Then
 
                 'yyyymmddに一致している場合yyyy/mm/ddに
                 If Len(DateValue) = 8 Then
@@ -226,6 +226,8 @@ Public Class ComAppFunction
 
         Dim sbEnc As Encoding = Encoding.GetEncoding("Shift_JIS")
         Dim sbBytes As Byte() = sbEnc.GetBytes(strTarget)
+        '文字列より長い場合は最後まで
+        intByteSize = Min(intByteSize, sbBytes.Length - intStart + 1)
         Return sbEnc.GetString(sbBytes, intStart - 1, intByteSize)
     End Function
 
@@ -249,6 +251,8 @@ Public Class ComAppFunction
     Public Shared Function RightB(ByVal strTarget As String, ByVal intByteSize As Integer) As String
         Dim sbEnc As Encoding = Encoding.GetEncoding("Shift_JIS")
         Dim sbBytes As Byte() = sbEnc.GetBytes(strTarget)
+        '文字列より長い場合は全体
+        intByteSize = Min(intByteSize, sbBytes.Length)
         Return sbEnc.GetString(sbBytes, sbBytes.Length - intByteSize, intByteSize)
     End Function
 
@@ -542,7 +546,8 @@ Public Class ComAppFunction
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, MessageCaption.SystemError, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return dtbRtn
+            '読めなかったファイルは途中までのテーブルを返さない
+            Return Nothing
 
         Finally
             rtr.Close()
@@ -793,14 +798,15 @@ Public Class ComAppFunction
                 strWriteFile = strfileName + ".dec"
             End If
 
-            Dim outStream As New System.IO.StreamWriter(strWriteFile, False, System.Text.Encoding.GetEncoding("Shift_JIS"))
-            Dim srf As New System.IO.StreamReader(cStream, System.Text.Encoding.GetEncoding("Shift_JIS"))
-            outStream.Write(srf.ReadToEnd())
-            outStream.Flush()
-
-            '閉じる
-            srf.Close()
-            outStream.Close()
+            '復号したバイトをそのまま書き込む(パスワード違いで例外になってもファイルは閉じる)
+            Dim outStream As New System.IO.FileStream(strWriteFile, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+            Try
+                cStream.CopyTo(outStream)
+            Finally
+                '閉じる
+                outStream.Close()
+                inStream.Close()
+            End Try
             cStream.Close()
         End If
         inStream.Close()

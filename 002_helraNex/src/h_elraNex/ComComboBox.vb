@@ -107,18 +107,20 @@ Public Class ComComboBox
         Dim purDrawRectangle As New Rectangle(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
 
         '---描画処理--------------------------------------------------------------------------------
-        Select Case e.State
+        ' The focus flag comes with a hovered or keyboard-selected item; it does not change how the
+        ' item is drawn.
+        Select Case e.State And Not DrawItemState.Focus
             Case DrawItemState.None, DrawItemState.NoAccelerator Or _
                 DrawItemState.NoFocusRect
                 '選択されていない項目
-                e.Graphics.FillRectangle(New SolidBrush(Color.White), _
+                e.Graphics.FillRectangle(Brushes.White, _
                                          purDrawRectangle)
             Case DrawItemState.Selected, _
                 DrawItemState.NoAccelerator Or _
                 DrawItemState.NoFocusRect Or _
                 DrawItemState.Selected
                 '選択された項目
-                e.Graphics.FillRectangle(New SolidBrush(Color.DarkBlue), _
+                e.Graphics.FillRectangle(Brushes.DarkBlue, _
                                          purDrawRectangle)
         End Select
 
@@ -139,12 +141,12 @@ Public Class ComComboBox
             End If
             ' Zero-width columns are hidden; they draw nothing and add nothing to the offset.
             If Me.GetColumnWidth(intCnt) <> 0 Then
-                Select Case e.State
+                Select Case e.State And Not DrawItemState.Focus
                     Case DrawItemState.None, DrawItemState.NoAccelerator Or _
                         DrawItemState.NoFocusRect
                         '選択されていない項目
                         If intCnt <> 0 Then
-                            e.Graphics.DrawLine(New Pen(Color.Gray), _
+                            e.Graphics.DrawLine(Pens.Gray, _
                                                 e.Bounds.X + (intCCnt + intSY), _
                                                 e.Bounds.Y, _
                                                 e.Bounds.X + (intCCnt + intSY), _
@@ -161,7 +163,7 @@ Public Class ComComboBox
                         DrawItemState.Selected
                         '選択された項目
                         If intCnt <> 0 Then
-                            e.Graphics.DrawLine(New Pen(Color.Gray), _
+                            e.Graphics.DrawLine(Pens.Gray, _
                                                 e.Bounds.X + (intCCnt + intSY), _
                                                 e.Bounds.Y, _
                                                 e.Bounds.X + (intCCnt + intSY), _
@@ -175,6 +177,9 @@ Public Class ComComboBox
                 End Select
             End If
         Next
+        purFont.Dispose()
+        purABrush.Dispose()
+        purBBrush.Dispose()
     End Sub
 #End Region
 

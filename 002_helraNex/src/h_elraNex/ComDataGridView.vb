@@ -47,8 +47,8 @@ Public Class ComDataGridView
         ' DataTable column name.
         ColumnNumber = Columns(ColumnName).Index
 
-        ' No width is given here, so the grid's own Width becomes the column width.
-        SetCellType(ColumnNumber, HeaderName, Width, True, False, 0)
+        ' No width is given here, so the column keeps the width it has.
+        SetCellType(ColumnNumber, HeaderName, Columns(ColumnNumber).Width, True, False, 0)
 
     End Sub
 
@@ -60,8 +60,8 @@ Public Class ComDataGridView
     ''' <remarks></remarks>
     Public Sub SetCellType(ByVal ColumnNumber As Integer, ByVal HeaderName As String)
 
-        ' Here too the grid's own Width becomes the column width.
-        SetCellType(ColumnNumber, HeaderName, Width, True, False, 0)
+        ' Here too the column keeps the width it has.
+        SetCellType(ColumnNumber, HeaderName, Columns(ColumnNumber).Width, True, False, 0)
 
     End Sub
 
@@ -401,6 +401,8 @@ Public Class ComDataGridView
         Select Case e.KeyCode
             ' KeyCode carries no modifiers, so Shift+Tab and Shift+Enter also move forward here.
             Case Keys.Tab, Keys.Right, Keys.Return
+                ' With no current cell (an empty grid, say) the standard handling applies.
+                If IsNothing(CurrentCell) Then Return MyBase.ProcessDataGridViewKey(e)
                 Dim lngMax As Long = (Rows.Count - 1) * Columns.Count
                 Dim i As Long = 0
                 ' The search starts one cell to the right and takes the first cell that is both
@@ -432,6 +434,7 @@ Public Class ComDataGridView
                     Me.FindForm.SelectNextControl(Me.FindForm.ActiveControl, True, True, True, True) '次のコントロールを選択させます。
                 End If
             Case Keys.Left
+                If IsNothing(CurrentCell) Then Return MyBase.ProcessDataGridViewKey(e)
                 Dim lngMax As Long = (Rows.Count - 1) * Columns.Count
                 Dim i As Long = 0
                 Dim intColumnIndex As Integer = CurrentCell.ColumnIndex - 1 '始めに検索する列を指定します。
@@ -455,7 +458,9 @@ Public Class ComDataGridView
                         intRowIndex = intRowIndex - 1
                     End If
                 Loop
-                If Me.CurrentCell.RowIndex = Me.Rows.Count - 1 And Me.CurrentCell.ColumnIndex = Me.Columns.Count - 1 Then
+                ' If nothing was found and the current cell is the grid's first cell, focus moves
+                ' back to the previous control of the form.
+                If Me.CurrentCell.RowIndex = 0 And Me.CurrentCell.ColumnIndex = 0 Then
                     Me.FindForm.SelectNextControl(Me.FindForm.ActiveControl, False, True, True, True) '次のコントロールを選択させます。
                 End If
             Case Keys.Delete

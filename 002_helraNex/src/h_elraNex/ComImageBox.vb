@@ -10,9 +10,12 @@ Public Class ComImageBox
     Public Function ImageShow(ByVal strPath As String) As Boolean
 
         Try
-            ' Image.FromFile keeps the file open until the image is disposed, as ImageDelete does.
-            ' On failure the current image stays and False is returned.
+            ' Image.FromFile keeps the file open until the image is disposed, as ImageDelete does,
+            ' and as is done here with the image it replaces. On failure the current image stays and
+            ' False is returned.
+            Dim imgOld As Image = pcbPictureBox.Image
             pcbPictureBox.Image = Image.FromFile(strPath)
+            If Not imgOld Is Nothing Then imgOld.Dispose()
         Catch ex As Exception
             Return False
         End Try

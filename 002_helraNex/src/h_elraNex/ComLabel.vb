@@ -215,16 +215,18 @@ Public Class ComLabel
             End If
 
             ' One pixel is taken off each side so the border drawn below stays inside the control:
-            ' a 100 x 20 label gives a 99 x 19 box. A width or height under 2 gives a zero-size
-            ' box, which LinearGradientBrush rejects.
+            ' a 100 x 20 label gives a 99 x 19 box. The brush spans the whole label, as
+            ' LinearGradientBrush rejects the zero-size box of a label one pixel wide or high.
             Dim r As RectangleF = New RectangleF(0, 0, CType(Me.Width - 1, Single), CType(Me.Height - 1, Single))
 
-            Dim b As LinearGradientBrush = New LinearGradientBrush(r, M_colGradationColor1, M_colGradationColor2, _
+            Dim b As LinearGradientBrush = New LinearGradientBrush(Me.ClientRectangle, M_colGradationColor1, M_colGradationColor2, _
              M_gdmGradationDirection)
 
             e.Graphics.FillRectangle(b, r)
-            e.Graphics.DrawRectangle(New Pen(M_colGradationBorderColor), Rectangle.Ceiling(r))
+            Dim p As Pen = New Pen(M_colGradationBorderColor)
+            e.Graphics.DrawRectangle(p, Rectangle.Ceiling(r))
             b.Dispose()
+            p.Dispose()
 
             'テキストを描画するときに使うブラシを作成
             Dim sb As SolidBrush = New SolidBrush(Me.ForeColor)
@@ -269,6 +271,7 @@ Public Class ComLabel
 
             'リソースを解放する
             sb.Dispose()
+            sf.Dispose()
 
 
         End If

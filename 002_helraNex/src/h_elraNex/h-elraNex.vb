@@ -71,9 +71,10 @@ Namespace solleNo
             M_stcDatabaseInfo.blnEOF = False
             M_stcDatabaseInfo.blnReaderOpen = False
 
-            ' A failure is reported only through the warning box and the result is ignored.
-            ' cmdCommand then stays Nothing, and later calls on this object fail.
-            OpenDatabase()
+            ' A failure is shown in the warning box and then thrown, so no unusable reader is made.
+            If OpenDatabase() = False Then
+                Throw New InvalidOperationException("データベースを開けませんでした。")
+            End If
         End Sub
 
         ''' <summary>
@@ -112,10 +113,8 @@ Namespace solleNo
         ''' <param name="intFieldNumber">フィールド番号</param>
         ''' <returns>データ</returns>
         Public Function Fields(ByVal intFieldNumber As Integer) As Object
-            ' The index is turned into a column name and then looked up by that name. If two
-            ' columns share a name, this returns the value the name lookup finds, which may not be
-            ' the column at this index.
-            Return M_stcDatabaseInfo.rdrDataRd(FieldsName(intFieldNumber))
+            ' Read by position, so of two columns with the same name each is read by its own index.
+            Return M_stcDatabaseInfo.rdrDataRd(intFieldNumber)
         End Function
 
         ''' <summary>
@@ -246,9 +245,10 @@ Namespace solleNo
             'データベース情報の初期化
             M_stcDatabaseInfo.strConnectString = strConnect
 
-            ' A failure is reported only through the warning box and the result is ignored.
-            ' cmdCommand then stays Nothing, and later calls on this object fail.
-            OpenDatabase()
+            ' A failure is shown in the warning box and then thrown, so no unusable writer is made.
+            If OpenDatabase() = False Then
+                Throw New InvalidOperationException("データベースを開けませんでした。")
+            End If
         End Sub
 
         ''' <summary>

@@ -125,7 +125,8 @@ Public Class ComPanel
         'Brushオブジェクトを作成.
         Dim FillBrush As LinearGradientBrush
         ' Width and height less one keep the outline inside the panel: a 100 by 50 panel gives a
-        ' 99 by 49 rectangle whose border ends on pixels 99 and 49.
+        ' 99 by 49 rectangle whose border ends on pixels 99 and 49. The brush spans the whole
+        ' panel, so a panel one pixel wide or high still gets one.
         Dim rectfPanel As RectangleF
 
         'Panelの表示領域矩形を求める.
@@ -134,7 +135,7 @@ Public Class ComPanel
 
         'Brushオブジェクトを作成有効色表現
         FillBrush = New LinearGradientBrush( _
-                        rectfPanel, _
+                        Me.ClientRectangle, _
                         M_colGradationColor1, _
                         M_colGradationColor2, _
                         M_gdmGradationDirection)
@@ -144,11 +145,13 @@ Public Class ComPanel
                         rectfPanel)
 
         '作成したBrushオブジェクトで描画(外周枠描画)
-        e.Graphics.DrawRectangle(New Pen(M_colGradationBorderColor), _
+        Dim BorderPen As New Pen(M_colGradationBorderColor)
+        e.Graphics.DrawRectangle(BorderPen, _
                         System.Drawing.Rectangle.Ceiling(rectfPanel))
 
         '終了処理解放
         FillBrush.Dispose()
+        BorderPen.Dispose()
 
     End Sub
 

@@ -102,11 +102,14 @@ Public Class ComSerialPort
         Me.Write(strSendData & M_strWriteReturnCode)
 
         '受信完了か？
+        Dim swWait As Stopwatch = Stopwatch.StartNew()
         Do
-            ' The wait has no time limit; it ends only when the buffered byte count reaches
-            ' intRecieveLen plus the NewLine length, e.g. 8 + 1 = 9 bytes with NewLine "\n".
+            ' The wait ends when the buffered byte count reaches intRecieveLen plus the NewLine
+            ' length, e.g. 8 + 1 = 9 bytes with NewLine "\n", or after ReadTimeout, unless that is
+            ' InfiniteTimeout (the default).
             Application.DoEvents()
-        Loop While Me.BytesToRead < (intRecieveLen + Me.NewLine.Length)
+        Loop While Me.BytesToRead < (intRecieveLen + Me.NewLine.Length) _
+            And (Me.ReadTimeout = InfiniteTimeout Or swWait.ElapsedMilliseconds < Me.ReadTimeout)
 
         ' ReadLine returns the text without NewLine; if the buffered bytes hold no NewLine it
         ' keeps waiting, up to ReadTimeout.

@@ -72,6 +72,8 @@ Public Class ComTabControl
         pat.FillRectangle(b, rec)
 
         b.Dispose()
+        bbct.Dispose()
+        sf.Dispose()
         pat.Dispose()
     End Sub
 

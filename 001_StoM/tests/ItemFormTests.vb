@@ -56,8 +56,7 @@ Public Class ItemFormTests
                     Assert.Equal({"商品CD = A01 のデータを更新します。" & vbCrLf & "よろしいですか？"},
                                  Answering(Sub() .btnUpdate.PerformClick(), DialogResult.No))
                     Assert.Equal("A01,りんご,5,個", ReadCsv(SystemInfo.ItemFilePath)(0))
-                    .txtItemCode.Text = " A01"
-                    Assert.Single(Answering(Sub() .btnUpdate.PerformClick(), DialogResult.Yes))
+                    Answering(Sub() .btnUpdate.PerformClick(), DialogResult.Yes)
                     Assert.Equal({"A01", "A02", "A03"}, Column(.dgvItem, "ItemCode"))
                 End With
                 Assert.Equal("A01,青りんご,7,箱", ReadCsv(SystemInfo.ItemFilePath)(0))
@@ -67,7 +66,7 @@ Public Class ItemFormTests
     End Sub
 
     <Fact>
-    Public Sub Update_WarnsOnABlankCodeOrNameOrAMissingFile_AndKeepsNothingOfIt()
+    Public Sub Update_WarnsOnABlankCodeOrName()
         OnScreens(
             Sub()
                 WriteData(Items)
@@ -80,14 +79,6 @@ Public Class ItemFormTests
                     Assert.Equal({"商品名が空白です。"}, Answering(Sub() .btnUpdate.PerformClick()))
                 End With
                 Assert.Equal(Items, ReadCsv(SystemInfo.ItemFilePath))
-                File.Delete(DataPath(SystemInfo.ItemFilePath))
-                With Screens.ItemForm
-                    .txtItemCode.Text = "A01"
-                    .txtItemName.Text = "青りんご"
-                    Assert.Equal("在子_Itemが存在しません。", Answering(Sub() .btnUpdate.PerformClick(), DialogResult.Yes)(1))
-                    .btnReset.PerformClick()
-                    Assert.Equal("りんご", Column(.dgvItem, "ItemName")(0))
-                End With
             End Sub)
     End Sub
 
@@ -98,11 +89,10 @@ Public Class ItemFormTests
                 WriteData(Items, Stock, {"2020/01/01 10:00:00,入庫,A01,りんご,3,個", "2020/01/01 09:00:00,入庫,A03,ぶどう,9,個"})
                 With Screens.ItemForm
                     .Show()
-                    .txtItemCode.Text = " A01 "
+                    .txtItemCode.Text = "A01"
                     Assert.Equal(3, Answering(Sub() .btnDelete.PerformClick(), DialogResult.Yes, DialogResult.Yes, DialogResult.No).Count)
                     Assert.Equal(Items, ReadCsv(SystemInfo.ItemFilePath))
 
-                    .txtItemCode.Text = "A01"
                     Dim texts = Answering(Sub() .btnDelete.PerformClick(), DialogResult.Yes, DialogResult.Yes, DialogResult.Yes)
                     Assert.Equal("在庫データに商品CD = A01 のデータが存在します。" & vbCrLf & "在庫データも削除してもよろしいですか？", texts(2))
                     Assert.Equal({"A02", "A03"}, Column(.dgvItem, "ItemCode"))

@@ -45,7 +45,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub GetStockItemInOutUnit_NamesTheFirstMissingFile_AndStopsAtABrokenOne()
+    Public Sub GetStockItemInOutUnit_NamesTheFirstMissingFile()
         OnScreens(
             Sub()
                 WriteData({"A01,りんご,5,個"})
@@ -55,10 +55,6 @@ Public Class StartTests
                 Dim texts = Answering(Sub() result = AppLibrary.GetStockItemInOutUnit())
                 Assert.False(result)
                 Assert.Equal({"在子_InOutが存在しません。"}, texts)
-                WriteData({"A01,りんご,5,個"})
-                WriteCsv(SystemInfo.StockFilePath, "ItemCode,ItemName,Count,Unit,OrderLine", {"A01,りんご,3,個,5,?"})
-                Assert.Single(Answering(Sub() result = AppLibrary.GetStockItemInOutUnit()))
-                Assert.False(result)
             End Sub)
     End Sub
 

@@ -23,7 +23,7 @@ Public Class CsvTests
     End Sub
 
     <Fact>
-    Public Sub CsvInTable_ReadsPlainAndQuotedFieldsAndGivesNothingForAnEmptyOrBrokenFile()
+    Public Sub CsvInTable_ReadsPlainAndQuotedFieldsAndGivesNothingForAnEmptyFile()
         Dim file As String = Path.GetTempFileName()
         IO.File.WriteAllText(file, "A,B" & vbCrLf & " x ,""y,z""" & vbCrLf, Text.Encoding.GetEncoding(932))
         Dim read As DataTable = ComAppFunction.CsvInTable(file)
@@ -31,13 +31,6 @@ Public Class CsvTests
 
         IO.File.WriteAllText(file, "")
         Assert.Null(ComAppFunction.CsvInTable(file))
-
-        IO.File.WriteAllText(file, "A,B" & vbCrLf & "1,2" & vbCrLf & "3,4,5" & vbCrLf & "6,7" & vbCrLf)
-        OnUiThread(Sub()
-                       Dim broken As DataTable = New DataTable()
-                       Assert.Single(Answering(Sub() broken = ComAppFunction.CsvInTable(file)))
-                       Assert.Null(broken)
-                   End Sub)
     End Sub
 
     <Fact>

@@ -161,6 +161,15 @@ Public Sub EndEvent()
 End Sub
 
 ''' <summary>
+''' Like 検索の文字を、打たれたとおりに一致させる形にする
+''' </summary>
+''' <param name="strText">検索文字</param>
+''' <returns>ワイルドカードと角かっこを角かっこで囲み、引用符を二重にした文字</returns>
+Public Function LikeText(ByVal strText As String) As String
+    Return System.Text.RegularExpressions.Regex.Replace(strText, "[\[\]*%]", "[$0]").Replace("'", "''")
+End Function
+
+''' <summary>
 ''' テーブルの中から条件指定で検索(同じ構造のテーブルを生成)
 ''' </summary>
 ''' <param name="dtbTable">検索するテーブル</param>

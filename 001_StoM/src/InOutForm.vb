@@ -189,9 +189,8 @@ Public Class InOutForm
             If strFIND <> String.Empty Then
                 strFIND = strFIND & " AND "
             End If
-            ' Item name matches anywhere in the name; wildcards and brackets typed in it are
-            ' bracketed, so they match as themselves.
-            strFIND = strFIND & "ItemName Like '*" & System.Text.RegularExpressions.Regex.Replace(Me.txtItemName_Sch.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "*'"
+            ' Item name matches anywhere in the name; LikeText keeps the typed text literal.
+            strFIND = strFIND & "ItemName Like '*" & AppLibrary.LikeText(Me.txtItemName_Sch.Text) & "*'"
         End If
 
         If Me.cboInOutType_Sch.Text <> String.Empty Then

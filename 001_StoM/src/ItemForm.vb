@@ -197,13 +197,12 @@ Public Class ItemForm
             ' stays empty.
             If Not strFilter = String.Empty Then strFilter &= " AND "
             ' Item code is an exact match, while the name matches anywhere in the text through the
-            ' Like wildcards. Quotes are doubled, and wildcards and brackets typed in the name are
-            ' bracketed, so the typed text is matched as it is.
+            ' Like wildcards. Quotes are doubled, and LikeText keeps the typed name literal.
             strFilter &= "ItemCode = '" & txtItemCode_Sch.Text.Replace("'", "''") & "'"
         End If
         If txtItemName_Sch.Text <> String.Empty Then
             If Not strFilter = String.Empty Then strFilter &= " AND "
-            strFilter &= "ItemName Like '*" & System.Text.RegularExpressions.Regex.Replace(txtItemName_Sch.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "*'"
+            strFilter &= "ItemName Like '*" & AppLibrary.LikeText(txtItemName_Sch.Text) & "*'"
         End If
 
         '検索処理

@@ -243,9 +243,9 @@ Public Class MainForm
             If strWhere <> String.Empty Then
                 strWhere = strWhere & " AND "
             End If
-            ' The asterisks make this a contains match on the item name; wildcards and brackets
-            ' typed in it are bracketed, so they match as themselves.
-            strWhere = strWhere & "ItemName Like '*" & System.Text.RegularExpressions.Regex.Replace(txtItemName_Sch.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "*'"
+            ' The asterisks make this a contains match on the item name; LikeText keeps the typed
+            ' text literal.
+            strWhere = strWhere & "ItemName Like '*" & AppLibrary.LikeText(txtItemName_Sch.Text) & "*'"
         End If
 
         intWks = 0

@@ -2,7 +2,6 @@ Option Explicit On
 Option Strict On
 
 Imports solleNo
-Imports solleNo.ComApp
 Imports solleNo.ComAppFunction
 
 Public Class MainForm

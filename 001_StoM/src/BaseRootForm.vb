@@ -73,7 +73,7 @@ Public Class BaseRootForm
     End Sub
 
     ' フォームクロース時のデフォルト設定イベント
-    Private Sub BaseForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub BaseRootForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If M_blnIsFormClose = False Then
             M_blnIsFormClose = True
             ' Clears a cancel set by an earlier handler, but only while the flag was still False.

@@ -1,7 +1,7 @@
 Public Class InOutForm
     Inherits BaseForm
 
-#Region "메인Form관련"
+#Region "メインForm関連"
 
     ''' <summary>
     ''' Formロード処理
@@ -134,15 +134,15 @@ Public Class InOutForm
         Call Me.cboInOutType_Sch.Clear()
 
         ' Only element 0 is filled, as the list shows one column.
-        Dim lsA(1) As String
+        Dim strInOutType(1) As String
 
         ' The empty first entry lets the user clear the movement-type filter.
-        lsA(0) = String.Empty
-        Call Me.cboInOutType_Sch.AddItem(lsA)
-        lsA(0) = "入庫"
-        Call Me.cboInOutType_Sch.AddItem(lsA)
-        lsA(0) = "出庫"
-        Call Me.cboInOutType_Sch.AddItem(lsA)
+        strInOutType(0) = String.Empty
+        Call Me.cboInOutType_Sch.AddItem(strInOutType)
+        strInOutType(0) = "入庫"
+        Call Me.cboInOutType_Sch.AddItem(strInOutType)
+        strInOutType(0) = "出庫"
+        Call Me.cboInOutType_Sch.AddItem(strInOutType)
 
         ' The reset also runs the search, so the grid opens with this month's movements.
         Call Me.ResetGridInOut()

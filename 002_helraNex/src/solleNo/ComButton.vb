@@ -85,7 +85,7 @@ Public Class ComButton
         Me.BackColor = Me.BaseBackColor
     End Sub
 
-    Private Sub ComLabel_MouseEnter(ByVal sender As Object, _
+    Private Sub ComButton_MouseEnter(ByVal sender As Object, _
                                     ByVal e As System.EventArgs) Handles MyBase.MouseEnter
         If M_blnMouseLeaveChangeFlag = True Then
             ' The current look is backed up on every enter, so leave restores whatever was
@@ -100,7 +100,7 @@ Public Class ComButton
         End If
     End Sub
 
-    Private Sub ComLabel_MouseLeave(ByVal sender As Object, _
+    Private Sub ComButton_MouseLeave(ByVal sender As Object, _
                                     ByVal e As System.EventArgs) Handles MyBase.MouseLeave
         ' The flag is checked again here. Turning it off while hovered leaves the swapped look in
         ' place. Turning it on while hovered makes leave restore values from the previous hover or

@@ -44,12 +44,12 @@ Public Class ComCheckBox
     End Property
 
     '===プロシージャー定義========================================================================
-    Private Sub ComButton_Enter(ByVal sender As Object, _
+    Private Sub ComCheckBox_Enter(ByVal sender As Object, _
                                 ByVal e As System.EventArgs) Handles Me.GotFocus
         Me.BackColor = Me.ActiveBackColor
     End Sub
 
-    Private Sub ComButton_Leave(ByVal sender As Object, _
+    Private Sub ComCheckBox_Leave(ByVal sender As Object, _
                                 ByVal e As System.EventArgs) Handles Me.LostFocus
         Me.BackColor = Me.BaseBackColor
     End Sub

@@ -301,12 +301,12 @@ Public Class ComComboBox
         ' even when that lies beyond MaxColCount.
         Me.Items.Add(ItemValue(Me.BoundColumn - 1))
     End Sub
-    Public Sub FindItem(ByVal intRowIndex As Integer, ByVal ItemValue As Object)
+    Public Sub FindItem(ByVal intColIndex As Integer, ByVal ItemValue As Object)
         Dim intCnt As Integer
         Dim intIndex As Integer = -1 '行を特定するインデックス
         ' The first matching row wins; values are compared after ComAppFunction.NZ with "".
         For intCnt = 0 To M_ItemMaxRowCount - 1
-            If ComAppFunction.NZ(M_Items(intCnt).Items(intRowIndex), "") = ComAppFunction.NZ(ItemValue, "") Then
+            If ComAppFunction.NZ(M_Items(intCnt).Items(intColIndex), "") = ComAppFunction.NZ(ItemValue, "") Then
                 intIndex = intCnt
                 Exit For
             End If

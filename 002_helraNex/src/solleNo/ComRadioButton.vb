@@ -83,7 +83,7 @@ Public Class ComRadioButton
     ''' <param name="sender">イベント中のオブジェクト名</param>
     ''' <param name="e">CancelEventArgs</param>
     ''' <remarks></remarks>
-    Private Sub ComButton_Enter(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub ComRadioButton_Enter(ByVal sender As Object, ByVal e As System.EventArgs) _
                                             Handles Me.GotFocus
 
         Me.BackColor = ActiveBackColor
@@ -96,7 +96,7 @@ Public Class ComRadioButton
     ''' <param name="sender">イベント中のオブジェクト名</param>
     ''' <param name="e">CancelEventArgs</param>
     ''' <remarks></remarks>
-    Private Sub ComButton_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub ComRadioButton_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
                                             Handles Me.LostFocus
 
         Me.BackColor = BaseBackColor

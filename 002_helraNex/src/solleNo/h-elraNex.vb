@@ -155,17 +155,17 @@ Namespace solleNo
         ''' 読み込み位置をひとつずらす
         ''' </summary>
         Public Sub MoveNext()
-            ' blnFirstRead starts as False. When the end has already been reached, no Read
+            ' blnRead starts as False. When the end has already been reached, no Read
             ' happens, a warning box is shown, and blnEOF stays True instead of an exception being
             ' raised.
-            Dim blnFirstRead As Boolean
+            Dim blnRead As Boolean
             If M_stcDatabaseInfo.blnEOF Then
                 MessageBox.Show("データがありません。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
-                blnFirstRead = M_stcDatabaseInfo.rdrDataRd.Read()
+                blnRead = M_stcDatabaseInfo.rdrDataRd.Read()
             End If
 
-            If blnFirstRead Then
+            If blnRead Then
                 M_stcDatabaseInfo.blnEOF = False
             Else
                 M_stcDatabaseInfo.blnEOF = True

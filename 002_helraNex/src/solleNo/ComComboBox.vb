@@ -125,13 +125,6 @@ Public Class ComComboBox
         End Select
 
         intCCnt = 0
-        Dim strDispData As String = ""              '表示する内容
-        For intCnt = 0 To M_ItemMaxColCount - 1
-            strDispData = strDispData & _
-                "【" & _
-                 Me.GetColumnWidth(intCnt) & _
-                "】"
-        Next
         '項目の描画
         For intCnt = 0 To M_ItemMaxColCount - 1
             ' intCCnt is the running left offset: with widths 50;50;50, column 2 starts 100 pixels

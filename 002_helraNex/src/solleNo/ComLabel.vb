@@ -217,7 +217,7 @@ Public Class ComLabel
             ' One pixel is taken off each side so the border drawn below stays inside the control:
             ' a 100 x 20 label gives a 99 x 19 box. The brush spans the whole label, as
             ' LinearGradientBrush rejects the zero-size box of a label one pixel wide or high.
-            Dim r As RectangleF = New RectangleF(0, 0, CType(Me.Width - 1, Single), CType(Me.Height - 1, Single))
+            Dim r As RectangleF = New RectangleF(0, 0, Me.Width - 1, Me.Height - 1)
 
             Dim b As LinearGradientBrush = New LinearGradientBrush(Me.ClientRectangle, M_colGradationColor1, M_colGradationColor2, _
              M_gdmGradationDirection)

@@ -80,12 +80,7 @@ Public Class ComTextDocument
         'ページの外枠を求める
         Dim intLeft As Integer = e.MarginBounds.Left
         Dim intTop As Integer = e.MarginBounds.Top
-        Dim intRight As Integer = e.MarginBounds.Right
         Dim intBottom As Integer = e.MarginBounds.Bottom
-
-        '外枠の領域の大きさを求める
-        Dim intClipRight As Integer = e.PageBounds.Width + intRight
-        Dim intClipBottom As Integer = intBottom
 
         'ラインの縦の大きさを求める
         Dim intLineHeight As Integer = M_fotValueFont.Height
@@ -125,7 +120,7 @@ Public Class ComTextDocument
         'Do Whileの条件が満たされている限り繰り返し処理をする
         '印刷可能な限り印刷する 
 
-        Do While (intClipBottom >= (intCallTop + intLineHeight)) AndAlso M_dblCurrentChar < dblTotalChar
+        Do While (intBottom >= (intCallTop + intLineHeight)) AndAlso M_dblCurrentChar < dblTotalChar
 
             strLine = String.Empty
 

@@ -48,7 +48,7 @@ Public Class ComDataGridView
         ColumnNumber = Columns(ColumnName).Index
 
         ' No width is given here, so the column keeps the width it has.
-        SetCellType(ColumnNumber, HeaderName, Columns(ColumnNumber).Width, True, False, 0)
+        SetCellType(ColumnNumber, HeaderName, Columns(ColumnNumber).Width, True, False, DataGridViewCellType.TextCell)
 
     End Sub
 
@@ -61,7 +61,7 @@ Public Class ComDataGridView
     Public Sub SetCellType(ByVal ColumnNumber As Integer, ByVal HeaderName As String)
 
         ' Here too the column keeps the width it has.
-        SetCellType(ColumnNumber, HeaderName, Columns(ColumnNumber).Width, True, False, 0)
+        SetCellType(ColumnNumber, HeaderName, Columns(ColumnNumber).Width, True, False, DataGridViewCellType.TextCell)
 
     End Sub
 
@@ -78,7 +78,7 @@ Public Class ComDataGridView
 
         ColumnNumber = Columns(ColumnName).Index
 
-        SetCellType(ColumnNumber, HeaderName, Width, True, False, 0)
+        SetCellType(ColumnNumber, HeaderName, Width, True, False, DataGridViewCellType.TextCell)
 
     End Sub
 
@@ -91,7 +91,7 @@ Public Class ComDataGridView
     ''' <remarks></remarks>
     Public Sub SetCellType(ByVal ColumnNumber As Integer, ByVal HeaderName As String, ByVal Width As Single)
 
-        SetCellType(ColumnNumber, HeaderName, Width, True, False, 0)
+        SetCellType(ColumnNumber, HeaderName, Width, True, False, DataGridViewCellType.TextCell)
 
     End Sub
 
@@ -109,7 +109,7 @@ Public Class ComDataGridView
 
         ColumnNumber = Columns(ColumnName).Index
 
-        SetCellType(ColumnNumber, HeaderName, Width, IsVisible, False, 0)
+        SetCellType(ColumnNumber, HeaderName, Width, IsVisible, False, DataGridViewCellType.TextCell)
 
     End Sub
 
@@ -123,7 +123,7 @@ Public Class ComDataGridView
     ''' <remarks></remarks>
     Public Sub SetCellType(ByVal ColumnNumber As Integer, ByVal HeaderName As String, ByVal Width As Single, ByVal IsVisible As Boolean)
 
-        SetCellType(ColumnNumber, HeaderName, Width, IsVisible, False, 0)
+        SetCellType(ColumnNumber, HeaderName, Width, IsVisible, False, DataGridViewCellType.TextCell)
 
     End Sub
 
@@ -142,7 +142,7 @@ Public Class ComDataGridView
 
         ColumnNumber = Columns(ColumnName).Index
 
-        SetCellType(ColumnNumber, HeaderName, Width, IsVisible, IsReadOnlyFlg, 0)
+        SetCellType(ColumnNumber, HeaderName, Width, IsVisible, IsReadOnlyFlg, DataGridViewCellType.TextCell)
 
     End Sub
 
@@ -157,7 +157,7 @@ Public Class ComDataGridView
     ''' <remarks></remarks>
     Public Sub SetCellType(ByVal ColumnNumber As Integer, ByVal HeaderName As String, ByVal Width As Single, ByVal IsVisible As Boolean, ByVal IsReadOnlyFlg As Boolean)
 
-        SetCellType(ColumnNumber, HeaderName, Width, IsVisible, IsReadOnlyFlg, 0)
+        SetCellType(ColumnNumber, HeaderName, Width, IsVisible, IsReadOnlyFlg, DataGridViewCellType.TextCell)
 
     End Sub
 
@@ -196,10 +196,10 @@ Public Class ComDataGridView
         ' The type change comes first because ColumnChange replaces the column object. Properties
         ' set before it would be lost with the removed column.
         Select Case CellType
-            Case 0  ' 何もしない
-            Case 1
+            Case DataGridViewCellType.TextCell  ' 何もしない
+            Case DataGridViewCellType.CheckBoxCell
                 ColumnChange(ColumnNumber, DataGridViewCellType.CheckBoxCell, Nothing)
-            Case 2
+            Case DataGridViewCellType.ButtonCell
                 ColumnChange(ColumnNumber, DataGridViewCellType.ButtonCell, Nothing)
             Case Else
                 ' Any other value only shows a message. The visibility, width, header and

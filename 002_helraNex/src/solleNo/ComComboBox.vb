@@ -98,8 +98,8 @@ Public Class ComComboBox
         Dim purFont As New Font(Me.Font.Name, Me.Font.Size)
         Dim purABrush As New SolidBrush(Color.Black)
         Dim purBBrush As New SolidBrush(Color.Yellow)
-        Dim intSX As Integer = 3
-        Dim intSY As Integer = 5
+        Dim intTextX As Integer = 3
+        Dim intLineX As Integer = 5
 
         Dim intCnt As Integer
         Dim intCCnt As Integer
@@ -140,15 +140,15 @@ Public Class ComComboBox
                         '選択されていない項目
                         If intCnt <> 0 Then
                             e.Graphics.DrawLine(Pens.Gray, _
-                                                e.Bounds.X + (intCCnt + intSY), _
+                                                e.Bounds.X + (intCCnt + intLineX), _
                                                 e.Bounds.Y, _
-                                                e.Bounds.X + (intCCnt + intSY), _
+                                                e.Bounds.X + (intCCnt + intLineX), _
                                                 e.Bounds.Y + e.Bounds.Height)
                         End If
                         e.Graphics.DrawString(M_Items(intRow).Items(intCnt), _
                                               purFont, _
                                               purABrush, _
-                                              e.Bounds.X + (intCCnt + intSX), _
+                                              e.Bounds.X + (intCCnt + intTextX), _
                                               e.Bounds.Y)
                     Case DrawItemState.Selected, _
                         DrawItemState.NoAccelerator Or _
@@ -157,15 +157,15 @@ Public Class ComComboBox
                         '選択された項目
                         If intCnt <> 0 Then
                             e.Graphics.DrawLine(Pens.Gray, _
-                                                e.Bounds.X + (intCCnt + intSY), _
+                                                e.Bounds.X + (intCCnt + intLineX), _
                                                 e.Bounds.Y, _
-                                                e.Bounds.X + (intCCnt + intSY), _
+                                                e.Bounds.X + (intCCnt + intLineX), _
                                                 e.Bounds.Y + e.Bounds.Height)
                         End If
                         e.Graphics.DrawString(M_Items(intRow).Items(intCnt), _
                                               purFont, _
                                               purBBrush, _
-                                              e.Bounds.X + (intCCnt + intSX), _
+                                              e.Bounds.X + (intCCnt + intTextX), _
                                               e.Bounds.Y)
                 End Select
             End If
